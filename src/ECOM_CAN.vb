@@ -266,11 +266,11 @@ Module ECOM_CAN
 
 			CANrxARBID = RXmessageEx.CANrxARBid
 			' 16777216 is 2^24, so this keeps the bits above the PGN and source-address fields.
-			CANrxPriority = CANrxARBID / 16777216
+			CANrxPriority = CANrxARBID \ 16777216
 			' The division binds tighter than And, so the mask keeps 16 bits of the identifier
-			' shifted down by 8. For example, &H0CF00400 / 256 gives &H0CF004, and And 65535
+			' shifted down by 8. For example, &H0CF00400 \ 256 gives &H0CF004, and And 65535
 			' leaves a PGN of &HF004.
-			CANrxPGN = CANrxARBID / 256 And 65535
+			CANrxPGN = CANrxARBID \ 256 And 65535
 
 			CANrxSourceAddress = CANrxARBID And 255
 

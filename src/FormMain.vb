@@ -247,6 +247,27 @@ Partial Public Class FormMain
         LabelButtonStatus(10) = Label51
         LabelButtonStatus(11) = Label53
 
+        ' The RGB value tab, index 1 of TabControl1: for each LED a picture, which opens the colour
+        ' dialog on a double-click, and its red, green and blue values, which TimerTX sends.
+        ReDim RGB_LED(14)
+        ReDim RGB_red(14)
+        ReDim RGB_green(14)
+        ReDim RGB_blue(14)
+        Dim TabPageRGBvalues As New TabPage("RGB LED values")
+        For X As Integer = 0 To 14
+            RGB_LED(X) = New PictureBox With {.BackColor = Color.Black, .BorderStyle = BorderStyle.FixedSingle,
+                .Location = New Point(20 + (X Mod 5) * 230, 20 + (X \ 5) * 170), .Size = New Size(80, 80)}
+            AddHandler RGB_LED(X).DoubleClick, AddressOf RGB_LED_doubleClick
+            RGB_red(X) = New NumericUpDown With {.Maximum = 255, .Width = 60,
+                .Location = New Point(RGB_LED(X).Right + 10, RGB_LED(X).Top)}
+            RGB_green(X) = New NumericUpDown With {.Maximum = 255, .Width = 60,
+                .Location = New Point(RGB_red(X).Left, RGB_red(X).Bottom + 5)}
+            RGB_blue(X) = New NumericUpDown With {.Maximum = 255, .Width = 60,
+                .Location = New Point(RGB_red(X).Left, RGB_green(X).Bottom + 5)}
+            TabPageRGBvalues.Controls.AddRange({RGB_LED(X), RGB_red(X), RGB_green(X), RGB_blue(X)})
+        Next
+        TabControl1.TabPages.Insert(1, TabPageRGBvalues)
+
         ' This must run before CheckForAvailableCOMports, because that routine reselects the saved
         ' port using CurrentComPortWaveShare.
         SetCurrentCOMsMode()
@@ -505,6 +526,8 @@ Partial Public Class FormMain
             If InterfaceType = "Ecom" Then
                 CheckECOMCANrx()
             ElseIf InterfaceType = "WaveShare" Then
+                ' Mono's SerialPort never raises DataReceived, so the timer reads the port.
+                SerialPort1_DataReceived(SerialPort1, Nothing)
                 CheckWaveShareCANrx()
             End If
         End If
@@ -541,6 +564,7 @@ Partial Public Class FormMain
         ElseIf TabControlCANinterface.SelectedIndex = 1 Then
             SaveSetting("CANkeyPad control", "Settings", "Interface Type", "WaveShare")
         End If
+        SetCurrentCOMsMode()
 
     End Sub
 
@@ -560,16 +584,15 @@ Partial Public Class FormMain
         SaveSetting("CANkeyPad control", "Settings", "USB Com Port WaveShare", (ComboBoxCOMportsWaveShare.Text))
     End Sub
 
-    Private Sub SerialPort1_DataReceived(sender As Object, e As IO.Ports.SerialDataReceivedEventArgs) Handles SerialPort1.DataReceived
+    Private Sub SerialPort1_DataReceived(sender As Object, e As IO.Ports.SerialDataReceivedEventArgs)
 
         ' Any error ends the handler quietly, leaving unread bytes in the port buffer.
         On Error GoTo ExitsDataReceived
         If InterfaceType = "WaveShare" Then
             Dim CheckSum As Integer
             ' Frames from the WaveShare adapter are 20 bytes long, so a frame is only read once at
-            ' least 20 bytes are waiting. Bytes left over stay buffered until the next
-            ' DataReceived event. This handler runs on the serial port's own thread, not the UI
-            ' thread.
+            ' least 20 bytes are waiting. Bytes left over stay buffered until the next call.
+            ' TimerCANrx_Tick calls this handler on the UI thread.
             Do While SerialPort1.BytesToRead > 19
                 SerialPort1.Read(WsRXbuffer, 0, 20)
                 CheckSum = 0

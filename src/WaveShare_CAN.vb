@@ -62,9 +62,6 @@ Module WaveShare_CAN
             ' The port name comes from the per-user VB settings store, defaulting to COM1.
             objComPort.PortName = GetSetting("CANkeyPad control", "Settings", "USB Com Port WaveShare", "COM1")
             objComPort.BaudRate = 2000000
-            ' DataReceived is raised once at least 20 bytes are buffered, the size of one adapter
-            ' frame.
-            objComPort.ReceivedBytesThreshold = 20
             objComPort.Parity = System.IO.Ports.Parity.None
             objComPort.StopBits = System.IO.Ports.StopBits.One
             objComPort.DataBits = 8
