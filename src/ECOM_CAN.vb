@@ -200,7 +200,7 @@ Module ECOM_CAN
         If inputSerialNumber > 0 Then
             'open CAN channel 
             ECOMhandle = CANOpen(inputSerialNumber, CAN_BAUD_250K, CANerrorCode)
-            ' A zero handle leaves COMstatus as it was and shows no message.
+            ' A zero handle leaves COMstatus as it was.
             If (ECOMhandle <> 0) Then 'Hey, it opened
                 COMstatus = True
 
@@ -210,6 +210,8 @@ Module ECOM_CAN
                 'Reset communications counters
                 CANtxPacketCount = 0
                 CANrxPacketCount = 0
+            Else
+                MsgBox("Error opening ECOM device")
             End If
         Else
             MsgBox("Error opening ECOM device")
@@ -231,9 +233,10 @@ Module ECOM_CAN
 		'Reads the number of Extended packets waiting in the receive queue
 		Do While rxQueueSize > 0 And COMstatus
 			CANpacketReceivedEcom("EXTENDED")
-			' DoEvents lets other handlers, including close, run in the middle of draining.
+			' DoEvents lets other handlers, including close, run in the middle of draining, so the
+			' queue is asked only while the adapter is still open.
 			System.Windows.Forms.Application.DoEvents()
-			rxQueueSize = GetQueueSize(ECOMhandle, CAN_GET_EFF_SIZE)
+			If COMstatus Then rxQueueSize = GetQueueSize(ECOMhandle, CAN_GET_EFF_SIZE)
 
 			' Must follow CANpacketReceivedEcom, which fills the shared CANrx fields this call
 			' reads.
@@ -241,13 +244,13 @@ Module ECOM_CAN
 		Loop
 
 		'Reads the number of Standard packets waiting in the receive queue
-		rxQueueSize = GetQueueSize(ECOMhandle, CAN_GET_SFF_SIZE)
+		If COMstatus Then rxQueueSize = GetQueueSize(ECOMhandle, CAN_GET_SFF_SIZE)
 
 		' Standard frames are read only after the extended queue is empty.
 		Do While rxQueueSize > 0 And COMstatus
 			CANpacketReceivedEcom("STANDARD")
 			System.Windows.Forms.Application.DoEvents()
-			rxQueueSize = GetQueueSize(ECOMhandle, CAN_GET_SFF_SIZE)
+			If COMstatus Then rxQueueSize = GetQueueSize(ECOMhandle, CAN_GET_SFF_SIZE)
 
 			ProcessReceivedCANmessage()
 		Loop
@@ -290,11 +293,13 @@ Module ECOM_CAN
 			'Get the message from the receive buffer
 			CANerrorCode = CANReceiveMessage(ECOMhandle, RXmessageStd)
 
-			' Rebuilds the 16-bit ID from two bytes. IDH 7 and IDL &HE5 give &H7E5. Priority, PGN
-			' and source address are not set on this path.
+			' Rebuilds the 16-bit ID from two bytes. IDH 7 and IDL &HE5 give &H7E5. The PGN is split
+			' from it as on the extended path, so a standard frame never passes for the last
+			' extended frame's PGN. Priority and source address are not set on this path.
 			CANrxARBID = RXmessageStd.CANrxIDH  '*********** Standard ID
 			CANrxARBID = CANrxARBID * 256
 			CANrxARBID = CANrxARBID + RXmessageStd.CANrxIDL    '***********
+			CANrxPGN = CANrxARBID \ 256 And 65535
 
 			CANrxDataLength = RXmessageStd.CANrxDatalength
 			CANrxData(0) = RXmessageStd.CANrxData1
@@ -399,7 +404,8 @@ Module ECOM_CAN
 		SingleCANtransmitEx.CANtxData7 = CANtxData(6)
 		SingleCANtransmitEx.CANtxData8 = CANtxData(7)
 
-		CANerrorCode = CANTransmitMessageEx(ECOMhandle, SingleCANtransmitEx)
+		' Close can run in TimerTX_Tick's DoEvents between frames; a closed adapter drops the frame.
+		If COMstatus Then CANerrorCode = CANTransmitMessageEx(ECOMhandle, SingleCANtransmitEx)
 
 		CANtxPacketCount += 1
 	End Sub

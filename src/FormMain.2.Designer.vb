@@ -1998,6 +1998,7 @@ Partial Class FormMain
         ' 
         ' HScrollBarBlue
         ' 
+        HScrollBarBlue.LargeChange = 1
         HScrollBarBlue.Location = New Point(36, 423)
         HScrollBarBlue.Maximum = 255
         HScrollBarBlue.Name = "HScrollBarBlue"
@@ -2006,6 +2007,7 @@ Partial Class FormMain
         ' 
         ' HScrollBarGreen
         ' 
+        HScrollBarGreen.LargeChange = 1
         HScrollBarGreen.Location = New Point(36, 366)
         HScrollBarGreen.Maximum = 255
         HScrollBarGreen.Name = "HScrollBarGreen"
@@ -2014,6 +2016,7 @@ Partial Class FormMain
         ' 
         ' HScrollBarRed
         ' 
+        HScrollBarRed.LargeChange = 1
         HScrollBarRed.Location = New Point(36, 312)
         HScrollBarRed.Maximum = 255
         HScrollBarRed.Name = "HScrollBarRed"

@@ -18,6 +18,8 @@ Partial Public Class FormMain
         ' The button stays disabled while the adapter opens. It is re-enabled only if COMstatus
         ' shows the open failed.
         ButtonOpenCOMs.Enabled = False
+        ' The interface chosen on its tab takes effect here, so Close COMs still closes the open one.
+        SetCurrentCOMsMode()
         If InterfaceType = "Ecom" Then
             OpenCANcomsECOM()
         ElseIf InterfaceType = "WaveShare" Then
@@ -58,6 +60,8 @@ Partial Public Class FormMain
         ComboBoxBackLightColorTop.Items.Add("Cyan")
         ComboBoxBackLightColorTop.Items.Add("White")
         ComboBoxBackLightColorTop.SelectedIndex = 1
+        ' The lists take no typed text, so each keeps a selection for TimerTX_Tick to send.
+        ComboBoxBackLightColorTop.DropDownStyle = ComboBoxStyle.DropDownList
 
         ComboBoxBackLightColorBottom.Items.Clear()
         ComboBoxBackLightColorBottom.Items.Add("Off")
@@ -70,6 +74,7 @@ Partial Public Class FormMain
         ComboBoxBackLightColorBottom.Items.Add("Cyan")
         ComboBoxBackLightColorBottom.Items.Add("White")
         ComboBoxBackLightColorBottom.SelectedIndex = 3
+        ComboBoxBackLightColorBottom.DropDownStyle = ComboBoxStyle.DropDownList
 
         ' Array position, not control name, decides the CAN channel. Positions 0 to 5 feed the
         ' first message of each pair and positions 6 to 11 feed the second.
@@ -101,6 +106,7 @@ Partial Public Class FormMain
             ComboBoxStatusLightColor(X).Items.Add("Cyan")
             ComboBoxStatusLightColor(X).Items.Add("White")
             ComboBoxStatusLightColor(X).SelectedIndex = 1
+            ComboBoxStatusLightColor(X).DropDownStyle = ComboBoxStyle.DropDownList
         Next
 
         ReDim ComboBoxStatusLightControl(11)
@@ -126,6 +132,7 @@ Partial Public Class FormMain
             ComboBoxStatusLightControl(X).Items.Add("Flash 1Hz")
             ComboBoxStatusLightControl(X).Items.Add("Flash 5Hz")
             ComboBoxStatusLightControl(X).SelectedIndex = 0
+            ComboBoxStatusLightControl(X).DropDownStyle = ComboBoxStyle.DropDownList
         Next
 
         ' Fifteen RGB LEDs are used, with indexes 0 to 14. The LedRedValue, LedGreenValue and
@@ -345,8 +352,8 @@ Partial Public Class FormMain
                 CANtxData(1) = CInt(HScrollBar1.Value)
                 For Channel = 0 To 5
                     ' Status channels 0 to 5 go in bytes 2 to 7 of this message, and channels 6 to
-                    ' 11 go in the next one. A SelectedIndex of -1 (no selection) would make CByte
-                    ' throw.
+                    ' 11 go in the next one. The lists take no typed text, so SelectedIndex is never
+                    ' -1 here.
                     CANtxData(Channel + 2) = CByte(ComboBoxStatusLightColor(Channel).SelectedIndex)
                 Next
                 TxString = "TX data: "
@@ -564,7 +571,6 @@ Partial Public Class FormMain
         ElseIf TabControlCANinterface.SelectedIndex = 1 Then
             SaveSetting("CANkeyPad control", "Settings", "Interface Type", "WaveShare")
         End If
-        SetCurrentCOMsMode()
 
     End Sub
 
@@ -594,15 +600,19 @@ Partial Public Class FormMain
             ' least 20 bytes are waiting. Bytes left over stay buffered until the next call.
             ' TimerCANrx_Tick calls this handler on the UI thread.
             Do While SerialPort1.BytesToRead > 19
-                SerialPort1.Read(WsRXbuffer, 0, 20)
+                ' Bytes before a frame's &HAA header are skipped one at a time, so the frames
+                ' realign after a lost byte or a port opened in the middle of a frame.
+                If SerialPort1.ReadByte() <> &HAA Then Continue Do
+                WsRXbuffer(0) = &HAA
+                SerialPort1.Read(WsRXbuffer, 1, 19)
                 CheckSum = 0
                 For Z As Integer = 2 To 18
                     CheckSum = CheckSum + WsRXbuffer(Z)
                 Next
                 ' The checksum is the low 8 bits of the sum of bytes 2 to 18, compared with byte
                 ' 19. For example, a sum of &H1A5 must match a byte 19 of &HA5. Frames that fail
-                ' the check are dropped without notice.
-                If (CheckSum And &HFF) = WsRXbuffer(19) Then
+                ' the check or lack the &H55 of the header are dropped without notice.
+                If (CheckSum And &HFF) = WsRXbuffer(19) And WsRXbuffer(1) = &H55 Then
                     ExtractRXcanDataWaveShare()
                 End If
             Loop

@@ -131,6 +131,7 @@ Module WaveShare_CAN
         WaveShareTXdata(16) = &H0
         WaveShareTXdata(17) = &H0
         WaveShareTXdata(18) = &H0
+        Call WaveShareTXmessage()
         ' This only drops the local reference; the port stays open through FormMain.SerialPort1.
         objComPort = Nothing
         Call DelayMs(100)
@@ -300,7 +301,7 @@ OpenWaveShareComFailed:
             If (FIFOCANrxInPointer > FIFOCANrxOutPointer) Then
                 FIFOlevel = FIFOCANrxInPointer - FIFOCANrxOutPointer
             ElseIf (FIFOCANrxInPointer < FIFOCANrxOutPointer) Then
-                FIFOlevel = CANRXFIFOSIZE - FIFOCANrxOutPointer + FIFOCANrxInPointer
+                FIFOlevel = CANRXFIFOSIZE + 1 - FIFOCANrxOutPointer + FIFOCANrxInPointer
             Else
                 FIFOlevel = 0
             End If

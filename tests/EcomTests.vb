@@ -26,6 +26,9 @@ Public Class EcomTests
                      .ComboBoxStatusLightColor(6).SelectedIndex = 5
                      .ComboBoxStatusLightControl(5).SelectedIndex = 2
                      .ComboBoxStatusLightControl(11).SelectedIndex = 3
+                     ' A key typed into a colour list's text (Mono's textbox_ctrl) must leave a selection.
+                     Dim Typing As TextBox = GetType(ComboBox).GetField("textbox_ctrl", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(.ComboBoxStatusLightColor(1))
+                     If Typing IsNot Nothing Then Raise(Typing, "OnKeyPress", New KeyPressEventArgs("x"c))
                      Assert.Equal({"18FF0100 8 47 50 08 01 01 01 01 01", "18FF0200 6 05 01 01 01 01 01",
                                    "18FF0300 6 00 00 00 00 00 02", "18FF0400 6 00 00 00 00 00 03"}, EcomFrames(4))
                      Assert.Equal("TX data: 47 50 08 01 01 01 01 01 ", .LabelBasicTXdata1.Text)
@@ -40,6 +43,10 @@ Public Class EcomTests
     Sub CloseComsClosesTheAdapter()
         OnUi(Sub()
                  OpenEcom()
+                 ' The other interface's tab, clicked while open, takes effect at the next Open.
+                 Form.TabControlCANinterface.SelectedTab = Form.TabPageWaveShareInterface
+                 Raise(Form.TabControlCANinterface, "OnClick", EventArgs.Empty)
+                 Assert.Single(EcomFrames(1))
                  Form.ButtonCloseCOMs.PerformClick()
                  Assert.False(COMstatus)
                  Assert.True(Form.ButtonOpenCOMs.Enabled)
@@ -74,7 +81,7 @@ Public Class EcomTests
     End Sub
 
     <Fact>
-    Sub TheValueStopsAtZeroAndOtherPgnsChangeNothing()
+    Sub TheValueStopsAtZeroAndOtherPgnsAndStandardFramesChangeNothing()
         OnUi(Sub()
                  OpenEcom()
                  Form.ProgressBar1.Value = 0
@@ -83,6 +90,7 @@ Public Class EcomTests
                  Dim Status As String() = ButtonStatus()
                  Dim Count As Long = pgnFFFErxCount
 
+                 EcomReceive("7E5 2 01 00")
                  EcomReceive("18FFFD81 2 01 00")
                  Assert.Equal(Status, ButtonStatus())
                  Assert.Equal("0", Form.LabelButton1value.Text)

@@ -1,12 +1,13 @@
 Public Class WaveShareTests
 
     <Fact>
-    Sub OpenComsOpensTheChosenPortAndSendsTheSetupFrame()
+    Sub OpenComsOpensTheChosenPortAndSendsTheSetupAndReceiveModeFrames()
         OnUi(Sub()
                  OpenWaveShare()
                  Assert.True(COMstatus)
                  Assert.True(Form.SerialPort1.IsOpen)
                  Assert.Equal("aa 55 02 05 02 00 00 00 00 00 00 00 00 00 00 00 00 00 00 09", AdapterFrame())
+                 Assert.Equal("aa 55 02 05 01 00 00 00 00 00 00 00 00 00 00 00 00 00 00 08", AdapterFrame())
              End Sub)
     End Sub
 
@@ -38,6 +39,10 @@ Public Class WaveShareTests
                  OpenWaveShare()
                  Form.ProgressBar1.Value = 0
                  Dim Count As Long = pgnFFFErxCount
+                 ' A stray byte ahead of the frames, as from a port opened in the middle of a frame.
+                 Using Adapter As New FileStream(AdapterEnd, FileMode.Open, FileAccess.Write)
+                     Adapter.WriteByte(0)
+                 End Using
                  AdapterSend(&H18FFFE81UI, {2, 0}, Skew:=1)
                  AdapterSend(&H18FFFE81UI, {5, 1})
                  PumpUntil(Function() pgnFFFErxCount > Count)
