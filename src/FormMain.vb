@@ -628,7 +628,7 @@ ExitsDataReceived:
         Next
     End Sub
 
-    Private Sub HScrollBar2_Scroll(sender As Object, e As ScrollEventArgs) Handles HScrollBarRed.Scroll
+    Private Sub HScrollBarRed_Scroll(sender As Object, e As ScrollEventArgs) Handles HScrollBarRed.Scroll
         For X As Integer = 0 To 14
             If CheckBoxRGBLED(X).Checked = True Then
                 ' The scroll bar value is copied to every LED whose checkbox is ticked, and the
