@@ -349,12 +349,12 @@ Partial Public Class FormMain
                 ' For example, top Red (1) and bottom Green (3) give 1*16+3 = 19 = &H13. The
                 ' largest value is 8*16+8 = 136, which still fits in a byte.
                 CANtxData(0) = ComboBoxBackLightColorBottom.SelectedIndex + ComboBoxBackLightColorTop.SelectedIndex * 16
-                CANtxData(1) = CInt(HScrollBar1.Value)
+                CANtxData(1) = HScrollBar1.Value
                 For Channel = 0 To 5
                     ' Status channels 0 to 5 go in bytes 2 to 7 of this message, and channels 6 to
                     ' 11 go in the next one. The lists take no typed text, so SelectedIndex is never
                     ' -1 here.
-                    CANtxData(Channel + 2) = CByte(ComboBoxStatusLightColor(Channel).SelectedIndex)
+                    CANtxData(Channel + 2) = ComboBoxStatusLightColor(Channel).SelectedIndex
                 Next
                 TxString = "TX data: "
                 For Channel = 0 To 7
@@ -372,7 +372,7 @@ Partial Public Class FormMain
                 CANtxSourceAddress = 0
                 CANtxDataLength = 6
                 For Channel = 0 To 5
-                    CANtxData(Channel) = CByte(ComboBoxStatusLightColor(Channel + 6).SelectedIndex)
+                    CANtxData(Channel) = ComboBoxStatusLightColor(Channel + 6).SelectedIndex
                 Next
                 TxString = "TX data: "
                 For Channel = 0 To 5
@@ -390,7 +390,7 @@ Partial Public Class FormMain
                 CANtxSourceAddress = 0
                 CANtxDataLength = 6
                 For Channel = 0 To 5
-                    CANtxData(Channel) = CByte(ComboBoxStatusLightControl(Channel).SelectedIndex)
+                    CANtxData(Channel) = ComboBoxStatusLightControl(Channel).SelectedIndex
                 Next
                 TxString = "TX data: "
                 For Channel = 0 To 5
@@ -408,7 +408,7 @@ Partial Public Class FormMain
                 CANtxSourceAddress = 0
                 CANtxDataLength = 6
                 For Channel = 0 To 5
-                    CANtxData(Channel) = CByte(ComboBoxStatusLightControl(Channel + 6).SelectedIndex)
+                    CANtxData(Channel) = ComboBoxStatusLightControl(Channel + 6).SelectedIndex
                 Next
                 TxString = "TX data: "
                 For Channel = 0 To 5
@@ -587,7 +587,7 @@ Partial Public Class FormMain
         CurrentComPortWaveShare = ComboBoxCOMportsWaveShare.Text
         ' The port is saved on every selection change, including changes made by
         ' CheckForAvailableCOMports.
-        SaveSetting("CANkeyPad control", "Settings", "USB Com Port WaveShare", (ComboBoxCOMportsWaveShare.Text))
+        SaveSetting("CANkeyPad control", "Settings", "USB Com Port WaveShare", ComboBoxCOMportsWaveShare.Text)
     End Sub
 
     Private Sub SerialPort1_DataReceived(sender As Object, e As IO.Ports.SerialDataReceivedEventArgs)
@@ -633,7 +633,7 @@ ExitsDataReceived:
             If CheckBoxRGBLED(X).Checked = True Then
                 ' The scroll bar value is copied to every LED whose checkbox is ticked, and the
                 ' others keep their values.
-                LedRedValue(X) = CInt(HScrollBarRed.Value)
+                LedRedValue(X) = HScrollBarRed.Value
             End If
         Next
         UpdateRGBLEDvalues()
@@ -642,7 +642,7 @@ ExitsDataReceived:
     Private Sub HScrollBarGreen_Scroll(sender As Object, e As ScrollEventArgs) Handles HScrollBarGreen.Scroll
         For X As Integer = 0 To 14
             If CheckBoxRGBLED(X).Checked = True Then
-                LedGreenValue(X) = CInt(HScrollBarGreen.Value)
+                LedGreenValue(X) = HScrollBarGreen.Value
             End If
         Next
         UpdateRGBLEDvalues()
@@ -651,7 +651,7 @@ ExitsDataReceived:
     Private Sub HScrollBarBlue_Scroll(sender As Object, e As ScrollEventArgs) Handles HScrollBarBlue.Scroll
         For X As Integer = 0 To 14
             If CheckBoxRGBLED(X).Checked = True Then
-                LedBlueValue(X) = CInt(HScrollBarBlue.Value)
+                LedBlueValue(X) = HScrollBarBlue.Value
             End If
         Next
         UpdateRGBLEDvalues()
