@@ -54,23 +54,22 @@ Module WaveShare_CAN
     ''' Any error jumps to the end label with nothing reported, leaving COMstatus unchanged.
     ''' </summary>
     Public Sub OpenCANcomsWaveShare()
-        Dim objComPort As System.IO.Ports.SerialPort
-
         On Error GoTo OpenWaveShareComFailed
-        objComPort = FormMain.SerialPort1
-        If Not (objComPort.IsOpen) Then
-            ' The port name comes from the per-user VB settings store, defaulting to COM1.
-            objComPort.PortName = GetSetting("CANkeyPad control", "Settings", "USB Com Port WaveShare", "COM1")
-            objComPort.BaudRate = 2000000
-            objComPort.Parity = System.IO.Ports.Parity.None
-            objComPort.StopBits = System.IO.Ports.StopBits.One
-            objComPort.DataBits = 8
-            objComPort.Handshake = System.IO.Ports.Handshake.None
-            objComPort.RtsEnable = False
-            objComPort.DtrEnable = False
-            objComPort.Encoding = System.Text.Encoding.GetEncoding(28591)      'use this to support 8-bit ascii data
-            objComPort.Open()
-        End If
+        With FormMain.SerialPort1
+            If Not (.IsOpen) Then
+                ' The port name comes from the per-user VB settings store, defaulting to COM1.
+                .PortName = GetSetting("CANkeyPad control", "Settings", "USB Com Port WaveShare", "COM1")
+                .BaudRate = 2000000
+                .Parity = System.IO.Ports.Parity.None
+                .StopBits = System.IO.Ports.StopBits.One
+                .DataBits = 8
+                .Handshake = System.IO.Ports.Handshake.None
+                .RtsEnable = False
+                .DtrEnable = False
+                .Encoding = System.Text.Encoding.GetEncoding(28591)      'use this to support 8-bit ascii data
+                .Open()
+            End If
+        End With
 
         '-----------------------------------------------------------------------------------
         ' Init wave share CAN interface
@@ -132,8 +131,6 @@ Module WaveShare_CAN
         WaveShareTXdata(17) = &H0
         WaveShareTXdata(18) = &H0
         Call WaveShareTXmessage()
-        ' This only drops the local reference; the port stays open through FormMain.SerialPort1.
-        objComPort = Nothing
         Call DelayMs(100)
 
         '-----------------------------------------------------------------------------------
@@ -257,7 +254,7 @@ OpenWaveShareComFailed:
                 RXdata(Index - 1) = WsRXbuffer(Index + 9)
             End If
         Next Index
-        rxTimeStamp = CLng(System.DateTime.Now.Hour * 3600000) + CLng(System.DateTime.Now.Minute * 60000) + (System.DateTime.Now.Second * 1000) + System.DateTime.Now.Millisecond - RxTimeOffsetMs
+        rxTimeStamp = System.DateTime.Now.Hour * 3600000 + System.DateTime.Now.Minute * 60000 + (System.DateTime.Now.Second * 1000) + System.DateTime.Now.Millisecond - RxTimeOffsetMs
 
         Call CanRXfifoPushWaveShare()
         ' Counts every call, including frames the push dropped while a write was in progress.
